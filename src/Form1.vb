@@ -168,9 +168,9 @@ Public Class Form1
         'skopírovať *.dwg do zložky s dwg
         For Each objekt In objekt
             Try
-                ' The substring keeps the leading backslash: "C:\setup\dwg\a.dwg" gives "\a.dwg",
-                ' joined as "...\CalberixCAD\dwg\a.dwg".
-                File.Copy(objekt, cestaAutocad.ToString & "\CalberixCAD\" & "dwg" & objekt.Substring(objekt.LastIndexOf("\"), objekt.Length - objekt.LastIndexOf("\")))
+                ' Path.GetFileName takes the name whatever the separator: "C:\setup\dwg\a.dwg" gives
+                ' "a.dwg", joined as "...\CalberixCAD\dwg\a.dwg".
+                File.Copy(objekt, cestaAutocad.ToString & "\CalberixCAD\" & "dwg\" & Path.GetFileName(objekt))
             Catch e As Exception
                 MsgBox(e.Message)
                 vysledok = 3
@@ -213,7 +213,7 @@ Public Class Form1
             If dodobejvac <> Nothing Then
                 ' The backup cannot clash with an old one because the CalberixCAD folder was just
                 ' deleted and recreated.
-                File.Copy(cestaAutocad.ToString & "\support\" & dodobejvac, cestaAutocad.ToString & "\calberixCAD\" & dodobejvac & ".zal")
+                File.Copy(cestaAutocad.ToString & "\support\" & dodobejvac, cestaAutocad.ToString & "\CalberixCAD\" & dodobejvac & ".zal")
                 obsah = File.ReadAllText(cestaAutocad.ToString & "\support\" & dodobejvac)
 
                 'vymaž predošlú verziu
@@ -222,7 +222,7 @@ Public Class Form1
                     ' The part before the start marker and the part after the end marker are kept,
                     ' and the fresh block goes at the end, so reinstalling replaces the earlier
                     ' block instead of stacking a second one.
-                    novystr = obsah.Substring(0, zmensit) + obsah.Substring(InStr(obsah, ";---CalberixCAD-KONIEC---") + 23) + novystr
+                    novystr = obsah.Substring(0, zmensit) + obsah.Substring(InStr(obsah, ";---CalberixCAD-KONIEC---") + 24) + novystr
                 Else
                     novystr = obsah + novystr
                 End If
