@@ -170,7 +170,7 @@ Public Class Form1
             Try
                 ' Path.GetFileName takes the name whatever the separator: "C:\setup\dwg\a.dwg" gives
                 ' "a.dwg", joined as "...\CalberixCAD\dwg\a.dwg".
-                File.Copy(objekt, cestaAutocad.ToString & "\CalberixCAD\" & "dwg\" & Path.GetFileName(objekt))
+                File.Copy(objekt, cestaAutocad.ToString & "\CalberixCAD\dwg\" & Path.GetFileName(objekt))
             Catch e As Exception
                 MsgBox(e.Message)
                 vysledok = 3

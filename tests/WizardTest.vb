@@ -23,9 +23,10 @@ Public MustInherit Class WizardTest
     Protected Function NewFolder(ByVal ParamArray files As String()) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         folders.Add(folder)
-        For Each file In files
-            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(folder, file)))
-            System.IO.File.WriteAllText(Path.Combine(folder, file), "")
+        For Each name In files
+            Dim target = Path.Combine(folder, name)
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            File.WriteAllText(target, "")
         Next
         Directory.CreateDirectory(folder)
         Return folder
