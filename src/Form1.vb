@@ -26,9 +26,12 @@ Public Class Form1
             For Each subkeysSt In subkeys
                 path = Registry.LocalMachine.OpenSubKey("SOFTWARE\Autodesk\AutoCAD\" + subkeysSt)
                 subk = path.GetSubKeyNames()
-                ' Only the first subkey under each release is read.
+                path.Close()
+                ' Only the first subkey under each release is read; a release without one is skipped.
+                If subk.Length = 0 Then Continue For
                 path = Registry.LocalMachine.OpenSubKey("SOFTWARE\Autodesk\AutoCAD\" + subkeysSt + "\" & subk(0))
                 cad = path.GetValue("AcadLocation")
+                path.Close()
                 If isacad(cad) <> "0" Then
                     i = i + 1
                     str(i) = cad
@@ -43,6 +46,7 @@ Public Class Form1
             For Each firmkeysSt In firmkeysString
                 path = Registry.LocalMachine.OpenSubKey("SOFTWARE\Chinaweal Longteng\" + firmkeysSt)
                 cadzl = path.GetValue("Location")
+                path.Close()
                 If isacad(cadzl) <> "0" Then
                     i = i + 1
                     str(i) = cadzl

@@ -9,6 +9,8 @@ Public Class FindInstallationsTests
         Dim zwcad = NewFolder("zwcad.exe")
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Autodesk\AutoCAD\R18.0\ACAD-8001:409").SetValue("AcadLocation", acad)
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Autodesk\AutoCAD\R17.0\ACAD-7001:409").SetValue("AcadLocation", NewFolder())
+        ' A release key left with no subkeys, e.g. after an uninstall, is skipped.
+        Registry.LocalMachine.CreateSubKey("SOFTWARE\Autodesk\AutoCAD\R19.0")
         Registry.LocalMachine.CreateSubKey("SOFTWARE\Chinaweal Longteng\ZWCAD 2010").SetValue("Location", zwcad)
         Dim form = ShowWizard()
         Dim zozver = CType(Find(form, "zozver"), ListBox)
