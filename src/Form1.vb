@@ -135,10 +135,10 @@ Public Class Form1
         vysledok = 1
 
         ' File.Copy below does not overwrite, so a leftover folder would make every copy fail.
-        If Directory.Exists(cestaAutocad.ToString & "/CalberixCAD") Then
+        If Directory.Exists(cestaAutocad & "/CalberixCAD") Then
             'vymazať calberix zložku pretože teraz si ju môžete vymazať sami
             Try
-                Directory.Delete(cestaAutocad.ToString & "/CalberixCAD", True)
+                Directory.Delete(cestaAutocad & "/CalberixCAD", True)
             Catch ex As Exception
                 MessageBox.Show("Ukončite všetky programy a skúste inštaláciu zopakovať", "Chyba", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return (0)
@@ -146,23 +146,23 @@ Public Class Form1
         End If
 
         'skopíruj súbory
-        Directory.CreateDirectory(cestaAutocad.ToString & "/CalberixCAD")
-        Directory.CreateDirectory(cestaAutocad.ToString & "/CalberixCAD/dwg")
+        Directory.CreateDirectory(cestaAutocad & "/CalberixCAD")
+        Directory.CreateDirectory(cestaAutocad & "/CalberixCAD/dwg")
         ' BaseDirectory ends with a separator, so "dwg" is appended directly.
-        objekt = Directory.GetFiles(cesta0.ToString & "dwg")
+        objekt = Directory.GetFiles(cesta0 & "dwg")
 
         'načitaj súbor calberixdoc.lsp, nahraď dátum a cestu k meniu
-        obsah = File.ReadAllText(cesta0.ToString & "calberixdoc.lsp")
+        obsah = File.ReadAllText(cesta0 & "calberixdoc.lsp")
         datumins = System.DateTime.Now
 
         obsah = obsah.Replace("datuminstalacie", datumins)
         ' Forward slashes are used so the path needs no escaping inside the LISP string.
-        novystr = obsah.Replace("CalberixCAD/calberix.mnu", cestaAutocad.replace("\", "/").ToString & "/CalberixCAD/calberix.mnu")
+        novystr = obsah.Replace("CalberixCAD/calberix.mnu", cestaAutocad.replace("\", "/") & "/CalberixCAD/calberix.mnu")
 
         'zkopíruj všetky súbory okrem *.dwg
         For Each textlsp In New String() {"calberix.mnu", "info.dcl", "wellcome.dcl", "readme.doc"}
             Try
-                File.Copy(cesta0.ToString & textlsp, cestaAutocad.ToString & "\CalberixCAD\" & textlsp)
+                File.Copy(cesta0 & textlsp, cestaAutocad & "\CalberixCAD\" & textlsp)
             Catch e As Exception
                 MsgBox(e.Message)
                 vysledok = 3
@@ -174,7 +174,7 @@ Public Class Form1
             Try
                 ' Path.GetFileName takes the name whatever the separator: "C:\setup\dwg\a.dwg" gives
                 ' "a.dwg", joined as "...\CalberixCAD\dwg\a.dwg".
-                File.Copy(objekt, cestaAutocad.ToString & "\CalberixCAD\dwg\" & Path.GetFileName(objekt))
+                File.Copy(objekt, cestaAutocad & "\CalberixCAD\dwg\" & Path.GetFileName(objekt))
             Catch e As Exception
                 MsgBox(e.Message)
                 vysledok = 3
@@ -183,9 +183,9 @@ Public Class Form1
 
         If typcadu = "zwcad" Then
             'súbor AppAutoLoad.app existuje?
-            If File.Exists(cestaAutocad.ToString & "\AppAutoLoad.app") = True Then
+            If File.Exists(cestaAutocad & "\AppAutoLoad.app") = True Then
                 'načítaj jeho obsah
-                obsah = File.ReadAllText(cestaAutocad.ToString & "\AppAutoLoad.app").Trim + vbNewLine
+                obsah = File.ReadAllText(cestaAutocad & "\AppAutoLoad.app").Trim + vbNewLine
             Else
                 'začína od nuly
                 obsah = ""
@@ -193,12 +193,12 @@ Public Class Form1
             ' Skips the write if the add-on is already listed, so repeated installs add no
             ' duplicate line.
             If InStr(obsah, "CalberixCAD") = 0 Then
-                menu = obsah + (cestaAutocad.ToString & "\CalberixCAD\calberixzwc.lsp").Replace("\", "/")
-                File.WriteAllText(cestaAutocad.ToString & "\AppAutoLoad.app", menu)
+                menu = obsah + (cestaAutocad & "\CalberixCAD\calberixzwc.lsp").Replace("\", "/")
+                File.WriteAllText(cestaAutocad & "\AppAutoLoad.app", menu)
             End If
 
             'skopíruj calberixzwc
-            File.WriteAllText(cestaAutocad.ToString & "\CalberixCAD\calberixzwc.lsp", novystr)
+            File.WriteAllText(cestaAutocad & "\CalberixCAD\calberixzwc.lsp", novystr)
         Else
             '50 krokov dozadu verzie autocadu ...
             For j = 0 To 50
@@ -209,7 +209,7 @@ Public Class Form1
                     textlsp = "acad20" & j & "doc.lsp"
                 End If
 
-                If File.Exists(cestaAutocad.ToString & "\support\" & textlsp) = True Then
+                If File.Exists(cestaAutocad & "\support\" & textlsp) = True Then
                     dodobejvac = textlsp
                 End If
             Next
@@ -217,8 +217,8 @@ Public Class Form1
             If dodobejvac <> Nothing Then
                 ' The backup cannot clash with an old one because the CalberixCAD folder was just
                 ' deleted and recreated.
-                File.Copy(cestaAutocad.ToString & "\support\" & dodobejvac, cestaAutocad.ToString & "\CalberixCAD\" & dodobejvac & ".zal")
-                obsah = File.ReadAllText(cestaAutocad.ToString & "\support\" & dodobejvac)
+                File.Copy(cestaAutocad & "\support\" & dodobejvac, cestaAutocad & "\CalberixCAD\" & dodobejvac & ".zal")
+                obsah = File.ReadAllText(cestaAutocad & "\support\" & dodobejvac)
 
                 'vymaž predošlú verziu
                 zmensit = InStr(obsah, ";---CalberixCAD-ZACIATOK---") - 1
@@ -232,7 +232,7 @@ Public Class Form1
                 End If
 
                 'ulož doc
-                File.WriteAllText(cestaAutocad.ToString & "\support\" & dodobejvac, novystr)
+                File.WriteAllText(cestaAutocad & "\support\" & dodobejvac, novystr)
             Else
                 vysledok = 2
             End If
