@@ -10,7 +10,7 @@ Public Class Form1
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim path, keyname As RegistryKey
-        Dim subkeys, subk, subkeysString, firmkeysString As Array
+        Dim subkeys, subk, firmkeysString As Array
         Dim cad As String
         Dim cadzl As String
         Dim subkeysSt, firmkeysSt As String
@@ -115,7 +115,7 @@ Public Class Form1
         Dim cesta0 = AppDomain.CurrentDomain.BaseDirectory ' cesta k nasej zlozke
 
         Dim textlsp, cestaAutocad, obsah, novystr, menu, dodobejvac As String
-        Dim velkost, vysledok, zmensit, j As Integer
+        Dim vysledok, zmensit, j As Integer
         Dim objekt
         Dim datumins As Date
 
