@@ -114,7 +114,7 @@ Public Class Form1
     Function instaluj(ByVal typcadu)
         Dim cesta0 = AppDomain.CurrentDomain.BaseDirectory ' cesta k nasej zlozke
 
-        Dim textlsp, cestaAutocad, obsah, novystr, menu, dodobejvac As String
+        Dim textlsp, cestaAutocad, obsah, novystr, menu, doclsp As String
         Dim vysledok, zmensit, j As Integer
         Dim objekt
         Dim datumins As Date
@@ -122,7 +122,7 @@ Public Class Form1
 
         cestaAutocad = cesta.Text 'cesta k zložke AutoCADu
 
-        dodobejvac = ""
+        doclsp = ""
 
         'skontroluj, či existuje zložka AutoCADu
         If Directory.Exists(cestaAutocad) = False Then
@@ -210,15 +210,15 @@ Public Class Form1
                 End If
 
                 If File.Exists(cestaAutocad & "\support\" & textlsp) = True Then
-                    dodobejvac = textlsp
+                    doclsp = textlsp
                 End If
             Next
             ' In VB an empty string equals Nothing, so this is false when no doc file was found.
-            If dodobejvac <> Nothing Then
+            If doclsp <> Nothing Then
                 ' The backup cannot clash with an old one because the CalberixCAD folder was just
                 ' deleted and recreated.
-                File.Copy(cestaAutocad & "\support\" & dodobejvac, cestaAutocad & "\CalberixCAD\" & dodobejvac & ".zal")
-                obsah = File.ReadAllText(cestaAutocad & "\support\" & dodobejvac)
+                File.Copy(cestaAutocad & "\support\" & doclsp, cestaAutocad & "\CalberixCAD\" & doclsp & ".zal")
+                obsah = File.ReadAllText(cestaAutocad & "\support\" & doclsp)
 
                 'vymaž predošlú verziu
                 zmensit = InStr(obsah, ";---CalberixCAD-ZACIATOK---") - 1
@@ -232,7 +232,7 @@ Public Class Form1
                 End If
 
                 'ulož doc
-                File.WriteAllText(cestaAutocad & "\support\" & dodobejvac, novystr)
+                File.WriteAllText(cestaAutocad & "\support\" & doclsp, novystr)
             Else
                 vysledok = 2
             End If
