@@ -116,7 +116,7 @@ Public Class Form1
 
         Dim textlsp, cestaAutocad, obsah, novystr, menu, doclsp As String
         Dim vysledok, zmensit, j As Integer
-        Dim objekt
+        Dim objekt, dwgsubory
         Dim datumins As Date
 
 
@@ -149,7 +149,7 @@ Public Class Form1
         Directory.CreateDirectory(cestaAutocad & "/CalberixCAD")
         Directory.CreateDirectory(cestaAutocad & "/CalberixCAD/dwg")
         ' BaseDirectory ends with a separator, so "dwg" is appended directly.
-        objekt = Directory.GetFiles(cesta0 & "dwg")
+        dwgsubory = Directory.GetFiles(cesta0 & "dwg")
 
         'načitaj súbor calberixdoc.lsp, nahraď dátum a cestu k meniu
         obsah = File.ReadAllText(cesta0 & "calberixdoc.lsp")
@@ -170,7 +170,7 @@ Public Class Form1
         Next
 
         'skopírovať *.dwg do zložky s dwg
-        For Each objekt In objekt
+        For Each objekt In dwgsubory
             Try
                 ' Path.GetFileName takes the name whatever the separator: "C:\setup\dwg\a.dwg" gives
                 ' "a.dwg", joined as "...\CalberixCAD\dwg\a.dwg".
