@@ -14,9 +14,9 @@ Public Class Form1
         Dim cad As String
         Dim cadzl As String
         Dim subkeysSt, firmkeysSt As String
-        Dim firmSt As String
+        Dim locationSt As String
         ' Slot 0 is never filled because i is raised before storing, so at most 99 paths fit.
-        Dim str(99) As String
+        Dim locations(99) As String
         Dim i As Integer
 
         'v registroch existuje stroj aj pohodlne oddelovaci riadok stary dobry autodesk
@@ -34,7 +34,7 @@ Public Class Form1
                 path.Close()
                 If isacad(cad) <> "0" Then
                     i = i + 1
-                    str(i) = cad
+                    locations(i) = cad
                 End If
             Next
             keyname.Close()
@@ -49,18 +49,18 @@ Public Class Form1
                 path.Close()
                 If isacad(cadzl) <> "0" Then
                     i = i + 1
-                    str(i) = cadzl
+                    locations(i) = cadzl
                 End If
             Next
             keyname.Close()
         End If
 
         'spracovanie vysledko
-        For Each firmSt In str
+        For Each locationSt In locations
             ' Unused slots are Nothing, and TypeOf Nothing Is String is False, so they are
             ' skipped.
-            If TypeOf firmSt Is String Then
-                zozver.Items.Add(firmSt)
+            If TypeOf locationSt Is String Then
+                zozver.Items.Add(locationSt)
             End If
         Next
         ' Selecting the last entry raises SelectedIndexChanged, which fills the path box; with no
