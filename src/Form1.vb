@@ -83,7 +83,7 @@ Public Class Form1
 
     Private Sub pokracuj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pokracuj.Click
         Dim typcadu As String
-        Dim ous As Integer
+        Dim stav As Integer
 
 
         typcadu = isacad(cesta.Text)
@@ -92,16 +92,16 @@ Public Class Form1
             Me.Close()
         Else
             If typcadu <> "0" Then
-                ous = instaluj(typcadu)
+                stav = instaluj(typcadu)
             Else
                 Dim result As DialogResult = MessageBox.Show("Autocad prevdepodobne nie je v zadanej zložke, chete napriek tomu pokračovať ?", "Upozornenie", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                 If result = Windows.Forms.DialogResult.Yes Then
-                    ous = instaluj(typcadu)
+                    stav = instaluj(typcadu)
                 End If
             End If
-            ' ous stays 0 when the user declines or instaluj fails, so no result is shown.
-            If ous > 0 Then
-                zaver(ous, typcadu)
+            ' stav stays 0 when the user declines or instaluj fails, so no result is shown.
+            If stav > 0 Then
+                zaver(stav, typcadu)
             End If
         End If
 
