@@ -172,8 +172,8 @@ Public Class Form1
         'skopírovať *.dwg do zložky s dwg
         For Each objekt In dwgsubory
             Try
-                ' Path.GetFileName takes the name whatever the separator: "C:\setup\dwg\a.dwg" gives
-                ' "a.dwg", joined as "...\CalberixCAD\dwg\a.dwg".
+                ' Path.GetFileName takes the drawing's own name: "C:\setup\dwg\a.dwg" gives "a.dwg",
+                ' joined as "...\CalberixCAD\dwg\a.dwg".
                 File.Copy(objekt, cestaAutocad & "\CalberixCAD\dwg\" & Path.GetFileName(objekt))
             Catch e As Exception
                 MsgBox(e.Message)

@@ -19,7 +19,7 @@ Public MustInherit Class WizardTest
         Return form.Controls.Find(name, True)(0)
     End Function
 
-    ''' <summary>Makes an empty folder holding the named files, empty too.</summary>
+    ''' <summary>Makes a folder holding the named files, all of them empty.</summary>
     Protected Function NewFolder(ByVal ParamArray files As String()) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         folders.Add(folder)
